@@ -262,7 +262,7 @@ Partial Public Class Main
             If SC("adb -s " + ConnDevice.Text + " pull """ + apkPath + """ " & Chr(34) & absPath & pkg.Text & ".apk" & Chr(34)).Contains("failed") = False Then
                 ' "打开目录" is the cancel button, so "Cancel" opens the folder.
                 If Msgbox2(Me, "完成", "已保存 " + pkg.Text + ".apk 到ApkExt目录下。", "确定", True, "打开目录") = "Cancel" Then
-                    Process.Start(absPath)
+                    Shell("cmd /c start """" """ & absPath & """", AppWinStyle.NormalFocus)
                 End If
             Else
                 Msgbox2(Me, "提取失败", "该系统禁止提取 " + pkg.Text + " 请使用安卓软件手动提取！", "确定", True, "取消")

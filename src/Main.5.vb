@@ -84,7 +84,7 @@ Partial Public Class Main
     Private Sub SAR_Click(sender As Object, e As EventArgs) Handles SAR.Click
         Dim FilePath As String = Application.StartupPath & "\Script\" & FileBat.FileName
         System.IO.File.WriteAllText(FilePath, BatScript.Text)
-        System.Diagnostics.Process.Start(FilePath)
+        Shell("cmd /c """ & FilePath & """", AppWinStyle.NormalFocus)
         runCmd.SnackBar(Me, "已启动", 3000) '触发SnackBar事件
     End Sub
 
@@ -384,8 +384,6 @@ Partial Public Class Main
     Sub RunLABADB()
         Dim Str1 As String = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell ip addr show to 0.0.0.0/0 scope global | findstr inet"), "/")(0)
         Dim ADBSRV As String = Replace(Replace(Str1, "inet ", ""), " ", "")
-        Dim Str2 As String = Split(runCmd.SC("adb shell getprop persist.sys.timezone"), ":")(1)
-        Dim ADBPORT As String = Replace(Str2, " ", "")
         If runCmd.SC("adb tcpip 5555").Contains("restarting") Then
             If runCmd.SC("adb connect " + ADBSRV).Contains("connected") Then
                 runCmd.Msgbox2(Me, "连接成功！", "请在列表内选择网络设备，连接后即可断开数据线！", "确定", False, "确定")

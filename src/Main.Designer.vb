@@ -3090,22 +3090,6 @@ Partial Class Main
         '
         Me.ImageList2.ImageStream = CType(resources.GetObject("ImageList2.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList2.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList2.Images.SetKeyName(0, "cellphone-screenshot.png")
-        Me.ImageList2.Images.SetKeyName(1, "home-outline.png")
-        Me.ImageList2.Images.SetKeyName(2, "apps.png")
-        Me.ImageList2.Images.SetKeyName(3, "cog-box.png")
-        Me.ImageList2.Images.SetKeyName(4, "cogs.png")
-        Me.ImageList2.Images.SetKeyName(5, "clock-fast.png")
-        Me.ImageList2.Images.SetKeyName(6, "information-outline.png")
-        Me.ImageList2.Images.SetKeyName(7, "package-variant-closed.png")
-        Me.ImageList2.Images.SetKeyName(8, "format-list-checkbox.png")
-        Me.ImageList2.Images.SetKeyName(9, "hexagon-slice-6.png")
-        Me.ImageList2.Images.SetKeyName(10, "cellphone.png")
-        Me.ImageList2.Images.SetKeyName(11, "overscan.png")
-        Me.ImageList2.Images.SetKeyName(12, "hammer-wrench.png")
-        Me.ImageList2.Images.SetKeyName(13, "battery-70.png")
-        Me.ImageList2.Images.SetKeyName(14, "cog-box.png")
-        Me.ImageList2.Images.SetKeyName(15, "console.png")
         '
         'OpenFileDialog1
         '
