@@ -135,8 +135,8 @@ Partial Public Class Main
             For Each strFile As String In OpenFileDialog1.FileNames
                 Dim fileadd = strFile
 
-                ' The last "\" segment is the file name. For example, "C:\a\b.txt" gives "b.txt".
-                Dim adds = Strings.Split(fileadd, "\")
+                ' The last path segment is the file name. For example, "C:\a\b.txt" gives "b.txt".
+                Dim adds = Strings.Split(fileadd, IO.Path.DirectorySeparatorChar)
                 ' The name is appended directly to pushFilePath, so that setting must end with
                 ' "/".
                 Dim addinstall = SC("adb -s " + ConnDevice.Text + " push " + """" + fileadd + """ " + """" + My.Settings.pushFilePath + adds(UBound(adds)) + """")

@@ -1,6 +1,6 @@
 #!/usr/bin/env python3
 """Stand-in for the Windows shell: cmd.exe (/c LINE, /k, batch files), findstr.exe, and the
-shell's "open" of a data file, folder or web address (`start X`, `cmd /c log.txt`, xdg-open).
+shell's "open" of a data file, folder or web address (`start X`, `cmd /c log.txt`).
 
 `cmd /c LINE` runs the line as cmd.exe would: Mono has already split it into arguments (quotes
 removed), so they are joined again (those with spaces re-quoted) and parsed Windows-style: words,
@@ -581,11 +581,6 @@ def launch(name, args):
         rc = findstr(args, sys.stdin.buffer if sys.stdin else io.BytesIO(), sys.stdout.buffer, sys.stderr.buffer)
         flush(sys.stdout.buffer)
         return rc
-    if name in ("xdg-open", "gnome-open", "kfmclient"):   # what Mono's shell-execute would call
-        target = args[-1] if args else ""
-        if re.match(r"[a-zA-Z][\w+.-]+:|www\.", target) and not target.startswith("file:"):
-            return Shell().open(target, sys.stdout.buffer)
-        return cmd_main(["/c", target[7:] if target.startswith("file://") else target])
     return cmd_main(args)
 
 
