@@ -49,6 +49,7 @@ Namespace MaterialSkin.Controls
 
             Controls.AddRange(New Control() {titleLabel, textPanel, cancel, ok})
             AcceptButton = ok
+            ActiveControl = ok
             If showCancel Then CancelButton = cancel
         End Sub
     End Class
