@@ -66,12 +66,12 @@ Public Class AppsTests
         OpenWith("com.example.notes")
         App.Answer("确定")
         App.Click(Function(m) m.KeepDataApk)
-        Assert.DoesNotContain("com.example.notes", App.Phone("shell pm list package"))
+        Assert.DoesNotContain("com.example.notes", App.Phone("shell pm list package -3"))
         Assert.Matches("卸载\(保留数据\) +com.example.notes$", LastLog())
         OpenWith("com.example.game")
         App.Answer("确定")
         App.Click(Function(m) m.UniApk)
-        Assert.DoesNotContain("com.example.game", App.Phone("shell pm list package"))
+        Assert.DoesNotContain("com.example.game", App.Phone("shell pm list package -3"))
     End Sub
 
     <Fact>
@@ -135,7 +135,7 @@ Public Class AppsTests
         File.WriteAllText(sent, "hello")
         App.Answer("file:" & sent)
         App.Click(Function(m) m.SedFile)
-        Assert.Contains("notes to send.txt", App.Phone("shell ls /sdcard"))
+        Assert.Contains("/sdcard/notes to send.txt", App.Ctl("get files"))
         Assert.Equal("发送文件", App.Main.SedFile.Text)
     End Sub
 
@@ -188,16 +188,15 @@ Public Class AppsTests
         App.OnUi(Sub(m) m.ChooseAll.Checked = True)
         Assert.True(App.OnUi(Function(m) m.gms.Checked AndAlso m.store.Checked AndAlso m.yy.Checked))
         App.Click(Function(m) m.DisableAll)
-        Dim disabled = App.Phone("shell pm list package -d")
         For Each name In {"com.google.android.gms", "com.android.vending", "com.google.android.music", "com.google.android.apps.podcasts", "com.android.chrome"}
-            Assert.Contains("package:" & name, disabled)
+            Assert.Equal("disabled-user", Package(name, "enabled"))
         Next
         App.OnUi(Sub(m) m.ChooseAll.Checked = False)
         Assert.False(App.OnUi(Function(m) m.gms.Checked OrElse m.store.Checked))
         App.OnUi(Sub(m) m.gms.Checked = True)
         App.Click(Function(m) m.EnableAll)
-        Assert.DoesNotContain("com.google.android.gms", App.Phone("shell pm list package -d"))
-        Assert.Contains("com.android.vending", App.Phone("shell pm list package -d"))
+        Assert.Equal("enabled", Package("com.google.android.gms", "enabled"))
+        Assert.Equal("disabled-user", Package("com.android.vending", "enabled"))
         App.OnUi(Sub(m) m.ChooseAll.Checked = True)
         App.Click(Function(m) m.EnableAll)
         App.OnUi(Sub(m) m.ChooseAll.Checked = False)

@@ -132,7 +132,7 @@ Public Class HomeTests
         App.Click(Function(m) m.SCBtn)
         Dim shot = Directory.GetFiles(folder).Except(before).Single()
         Assert.EndsWith(".png", shot)
-        Assert.DoesNotContain(Path.GetFileName(shot), App.Phone("shell ls /sdcard"))
+        Assert.DoesNotContain("/sdcard/" & Path.GetFileName(shot), App.Ctl("get files"))
         App.Settings.PushToPc = False
         App.Settings.PushToPcDel = False
     End Sub
