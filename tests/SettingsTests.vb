@@ -31,4 +31,16 @@ Public Class SettingsTests
                  End Sub)
         App.Click(Function(m) m.SavaPath)
     End Sub
+
+    <Fact>
+    Public Sub SettingNeverAssignedKeepsItsDefaultThroughSaveAndReload()
+        ' Starts from no saved settings, as a new user does.
+        Dim root = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        For Each config In Directory.GetFiles(root, "user.config", SearchOption.AllDirectories)
+            If File.ReadAllText(config).Contains("搞机工具箱.My.MySettings") Then File.Delete(config)
+        Next
+        Dim saved As New 搞机工具箱.My.MySettings With {.autoFill = True}
+        saved.Save()
+        Assert.Equal("/sdcard/", New 搞机工具箱.My.MySettings().pushFilePath)
+    End Sub
 End Class

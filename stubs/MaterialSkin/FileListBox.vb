@@ -43,7 +43,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             MyBase.Refresh()
         End Sub
 
+        ''' <summary>Lists the folder's matching files; the chosen file stays chosen while it is listed.</summary>
         Private Sub ReadFiles()
+            Dim chosen = FileName
             Dim names As New List(Of String)
             Dim folder = _path.Replace("\"c, System.IO.Path.DirectorySeparatorChar)
             Try
@@ -63,6 +65,7 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Items.Clear()
             Items.AddRange(names.ToArray())
             EndUpdate()
+            SelectedIndex = names.IndexOf(chosen)
         End Sub
     End Class
 
