@@ -69,6 +69,7 @@ Public Class BatteryTests
         Assert.Equal("停止", main.BatStaStart.Text)
         Assert.Matches("^00:00:00 +85 +31.2\r\n$", main.batSta.Text)
         App.WaitFor(Function() main.batSta.Text.Contains("00:00:02"))
+        Assert.Matches("^00:00:00 .*\r\n00:00:01 .*\r\n00:00:02 ", main.batSta.Text)
         Assert.Equal(1000, main.TimerBat.Interval)
         App.Click(Function(m) m.BatStaStart)
         Assert.Equal("开始", main.BatStaStart.Text)

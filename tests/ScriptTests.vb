@@ -44,6 +44,7 @@ Public Class ScriptTests
         File.WriteAllText(Path.Combine(Folder, "later.bat"), "")
         App.Click(Function(m) m.ReFS)
         Assert.Contains("later.bat", main.FileBat.Items.Cast(Of String))
+        Assert.Equal("demo.bat", main.FileBat.FileName)
     End Sub
 
     <Fact>
