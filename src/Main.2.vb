@@ -122,6 +122,7 @@ Partial Public Class Main
                 Dim t As Thread
                 ' ReadAct polls every second and stops within about a second of leaving this tab.
                 t = New Thread(New ThreadStart(AddressOf ReadAct))
+                t.IsBackground = True
                 t.Start()
                 If My.Settings.autoFill = True Then
                     AutoFillPkg.Checked = True
@@ -153,6 +154,7 @@ Partial Public Class Main
             Case = 4 '电池
                 Dim t As Thread
                 t = New Thread(New ThreadStart(AddressOf GetBatInfo))
+                t.IsBackground = True
                 t.Start()
                 Dim t2 As Thread
                 t2 = New Thread(New ThreadStart(AddressOf GetBatSpecInfo))
