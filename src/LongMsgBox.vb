@@ -6,8 +6,9 @@ Public Class LongMsgBox
     End Sub
 
     Private Sub LongMsgBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Overrides the designer's 312x408 client size; these include the border.
+        ' Overrides the designer's 312x408 client size: the width includes the border, and the
+        ' height ends just below the close button.
         Me.Width = 250
-        Me.Height = 230
+        Me.ClientSize = New Size(ClientSize.Width, WipeApk.Bottom + 16)
     End Sub
 End Class

@@ -64,9 +64,8 @@ Partial Public Class Main
             Dim dv = Split(t, vbTab)
             ' UBound equals the tab count.
             Dim shou = UBound(dv)
-            ' Limiting the split to that count drops the empty piece after the last tab; the last
-            ' entry keeps the remaining text.
-            Dim dv1 = Split(t, vbTab, shou)
+            ' The last tab is trimmed first, so the split gives exactly that many serials.
+            Dim dv1 = Split(t.TrimEnd(ControlChars.Tab), vbTab, shou)
             ConnDevice.DataSource = dv1
         End If
         ' Values outside 1 to 5 keep the designer's default color scheme.
@@ -302,9 +301,9 @@ Partial Public Class Main
             Dim temp As Double = CDbl(Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr temp"), "temperature:")(1) / 10)
             BatSpec.Text = "电量：" + CStr(level) + "%  电压：" + CStr(voltage) + "V" + "  温度：" + CStr(temp) + "℃"
         Catch ex As Exception
-            ' The program ends after this message when battery details cannot be read.
+            ' When battery details cannot be read, the summary shows N/A after this message.
             runCmd.Msgbox2(Me, "ERROR", "无法获取电池信息！", "确定", False, "取消")
-            End
+            BatSpec.Text = "电量：N/A"
         End Try
     End Sub
 

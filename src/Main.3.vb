@@ -143,6 +143,9 @@ Partial Public Class Main
                 If addinstall.Contains("pushed") Then
                     SnackBar(Me, "发送完成！", 3000)
                     SedFile.Text = "发送文件"
+                Else
+                    Msgbox2(Me, "ERROR", fileadd + " 发送失败！", "确定", False, "取消")
+                    SedFile.Text = "发送文件"
                 End If
             Next
         Else
@@ -256,7 +259,8 @@ Partial Public Class Main
         If Not GetApkExist() Then
             Msgbox2(Me, "ERROR", pkg.Text + "不存在，请检查包名！", "确定", True, "取消")
         Else
-            apkPath = Replace(Replace(SC("adb -s " + ConnDevice.Text + " shell pm path " + pkg.Text), "package:", ""), vbNewLine, "")
+            ' An app of split APKs prints one path per line; the first is its base.apk.
+            apkPath = Replace(Split(SC("adb -s " + ConnDevice.Text + " shell pm path " + pkg.Text), vbNewLine)(0), "package:", "")
             ' absPath is used as a folder prefix with the file name appended, so it must end with
             ' a path separator. Any output without "failed" counts as success.
             If SC("adb -s " + ConnDevice.Text + " pull """ + apkPath + """ " & Chr(34) & absPath & pkg.Text & ".apk" & Chr(34)).Contains("failed") = False Then

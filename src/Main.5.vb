@@ -374,6 +374,7 @@ Partial Public Class Main
                 runCmd.Msgbox2(Me, "完成", "已断开 " + ConnDevice.Text + "。请重启软件！", "确定", False, "退出软件")
                 End
             End If
+            Exit Sub
         End If
         LANDebug.Text = "连接中..."
         Dim LABADB As Threading.Thread = New Threading.Thread(AddressOf RunLABADB)
@@ -384,7 +385,7 @@ Partial Public Class Main
     Sub RunLABADB()
         Dim Str1 As String = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell ip addr show to 0.0.0.0/0 scope global | findstr inet"), "/")(0)
         Dim ADBSRV As String = Replace(Replace(Str1, "inet ", ""), " ", "")
-        If runCmd.SC("adb tcpip 5555").Contains("restarting") Then
+        If runCmd.SC("adb -s " + ConnDevice.Text + " tcpip 5555").Contains("restarting") Then
             If runCmd.SC("adb connect " + ADBSRV).Contains("connected") Then
                 runCmd.Msgbox2(Me, "连接成功！", "请在列表内选择网络设备，连接后即可断开数据线！", "确定", False, "确定")
                 RefreshDevices.PerformClick()
@@ -425,11 +426,15 @@ Partial Public Class Main
             TimerBat.Enabled = True
             BatStaStart.Icon = My.Resources.stop_circle_outline
             BatStaStart.Text = "停止"
-            Dim finBat As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
-            Arr = Split(finBat, "temperature:")
-            Dim cap As String = Replace(Arr(0), "level:", "")
-            Dim temp As Double = Math.Round(Arr(1) / 10, 2)
-            batSta.SelectedText = "00:00:00        " & CInt(cap) & "            " & temp & vbCrLf
+            Try
+                Dim finBat As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
+                Arr = Split(finBat, "temperature:")
+                Dim cap As String = Replace(Arr(0), "level:", "")
+                Dim temp As Double = Math.Round(Arr(1) / 10, 2)
+                batSta.SelectedText = "00:00:00        " & CInt(cap) & "            " & temp & vbCrLf
+            Catch
+                batSta.SelectedText = "00:00:00      设备已断开" & "  " & vbCrLf
+            End Try
         Else
             TimerBat.Enabled = False
             BatStaStart.Icon = My.Resources.play

@@ -28,11 +28,11 @@ Partial Public Class Main
             ' Strips the header line, the word "device" and line breaks, leaving serials separated
             ' by tabs. For example, two devices give "ABC\tXYZ\t".
             Dim Devices1 As String = Replace(Replace(Replace(SC("adb devices"), "List of devices attached", ""), "device", ""), vbCrLf, "")
-            ' SN is the number of tabs, so two devices give 2. It also caps how many pieces the
-            ' next Split returns.
+            ' SN is the number of tabs, so two devices give 2. With the last tab trimmed, the next
+            ' Split returns that many serials.
             Dim SN = UBound(Split(Devices1, vbTab))
 
-            Dim DeviceList() As String = Split(Devices1, vbTab, SN)
+            Dim DeviceList() As String = Split(Devices1.TrimEnd(ControlChars.Tab), vbTab, SN)
             Me.ConnDevice.DataSource = DeviceList
         Else
         End If
@@ -94,8 +94,8 @@ Partial Public Class Main
     Private Sub FileBat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles FileBat.SelectedIndexChanged
         '脚本文件路径
         Dim path As String = Application.StartupPath + "\Script" & "\" & FileBat.FileName
-        ' If the read fails, the editor and script buttons stay disabled, because they are enabled
-        ' only after the read succeeds.
+        ' If the read fails, the editor and the save button are disabled again, so the previous
+        ' script's text is not saved over the chosen file.
         Try
             '将文件读入 txt文本框中
             BatScript.Text = File.ReadAllText(path)
@@ -114,6 +114,9 @@ Partial Public Class Main
             '焦点，如果不设置的话在第一次打开文本之后光标还会在listbox中，需要点击一下文本框才会切换到文本框中闪烁
             BatScript.Focus()
         Catch
+            BatScript.Enabled = False
+            SAR.Enabled = False
+            BatScript.Text = "未选择脚本"
         End Try
     End Sub
     Private Sub NewScript_Click(sender As Object, e As EventArgs) Handles NewScript.Click

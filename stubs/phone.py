@@ -349,7 +349,7 @@ class Phone:
             return 1 if verb == "path" else self.err(f"Exception occurred while executing '{verb}':",
                                                      f"java.lang.IllegalArgumentException: Unknown package: {name}", rc=255)
         if verb == "path":
-            return self.p(f"package:{rec['path']}")
+            return self.p(*(f"package:{path}" for path in [rec["path"]] + rec.get("splits", [])))   # base.apk first
         if verb == "clear":   # the app's data is not modelled: clearing it stops the app
             self.stop(name)
             return self.p("Success")

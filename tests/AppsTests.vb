@@ -111,6 +111,13 @@ Public Class AppsTests
         App.Click(Function(m) m.ExtApk)
         Assert.True(File.Exists(apk))
         App.WaitFor(Function() File.ReadAllText(App.Opened).Contains("ApkExt"))
+        ' An app of split APKs: pm path prints base.apk and then each split.
+        File.Delete(apk)
+        Process.Start(New ProcessStartInfo("phonectl", "set packages/com.example.app/splits '[""/data/app/com.example.app-1/split_config.arm64_v8a.apk""]'") With {.UseShellExecute = False}).WaitForExit()
+        App.Answer("确定")
+        App.Click(Function(m) m.ExtApk)
+        App.Ctl("set packages/com.example.app/splits []")
+        Assert.True(File.Exists(apk))
     End Sub
 
     <Fact>
@@ -118,6 +125,8 @@ Public Class AppsTests
         OpenWith("com.example.app")
         App.Click(Function(m) m.InfoApk)
         Dim info = App.OnUi(Function(m) 搞机工具箱.My.MyProject.Forms.LongMsgBox.LoadData.Text)
+        ' The close button fits in the box.
+        Assert.True(App.OnUi(Function(m) 搞机工具箱.My.MyProject.Forms.LongMsgBox.ClientRectangle.Contains(搞机工具箱.My.MyProject.Forms.LongMsgBox.WipeApk.Bounds)))
         App.OnUi(Sub(m) 搞机工具箱.My.MyProject.Forms.LongMsgBox.Close())
         Assert.Equal("versionName=1.2.0" & vbCrLf & "versionCode=120" & vbCrLf & "minSdk=21" & vbCrLf & "targetSdk=33" & vbCrLf & "primaryCpuAbi=arm64-v8a", info)
     End Sub

@@ -13,6 +13,11 @@ Public Class BatteryTests
         App.Phone("shell dumpsys battery set level 40")
         App.WaitFor(Function() main.BatReadInfo.Text.Contains("level: 40"), 5)
         App.Phone("shell dumpsys battery reset")
+        App.Ctl("set battery/level unknown")
+        App.Answer("确定")
+        App.Page(4)
+        App.WaitFor(Function() main.BatSpec.Text = "电量：N/A")
+        App.Ctl("set battery/level 85")
     End Sub
 
     <Fact>
@@ -74,5 +79,10 @@ Public Class BatteryTests
         App.Click(Function(m) m.BatStaStart)
         Assert.Equal("开始", main.BatStaStart.Text)
         Assert.False(main.TimerBat.Enabled)
+        App.Ctl("usb off")
+        App.Click(Function(m) m.BatStaStart)
+        App.Ctl("usb on")
+        Assert.Equal("00:00:00      设备已断开  " & vbCrLf, main.batSta.Text)
+        App.Click(Function(m) m.BatStaStart)
     End Sub
 End Class

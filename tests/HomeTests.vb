@@ -83,6 +83,11 @@ Public Class HomeTests
         App.WaitFor(Function() App.OnUi(Function(m) m.ConnDevice.Items.Count) = 2)
         Assert.Contains("127.0.0.1:5555" & vbTab & "device", App.Phone("devices"))
         Assert.True(App.Shown("连接成功"))
+        ' Again from the cable, now with two devices listed.
+        Dim mark = App.Mark()
+        App.Answer("确定")
+        App.OnUi(Sub(m) m.LANDebug.PerformClick())
+        App.WaitFor(Function() App.Shown("连接成功", mark))
         App.Phone("disconnect 127.0.0.1:5555")
         App.Click(Function(m) m.RefreshDevices)
     End Sub
