@@ -23,6 +23,8 @@ Public Class App
     Private Shared form As 搞机工具箱.Main
     ''' <summary>The page and the action bar's colour as the program started.</summary>
     Public Shared StartPage, StartBar As Integer
+    ''' <summary>Set when the tests that share the program have all run.</summary>
+    Public Shared Finished As Boolean
 
     Public Shared ReadOnly Property Main As 搞机工具箱.Main
         Get
@@ -32,6 +34,8 @@ Public Class App
     End Property
 
     Private Shared Sub Start()
+        ' The program's End exits the whole run with code 0 before the summary; such a run fails.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not Finished Then Environment.FailFast("the program ended the test run")
         Environment.SetEnvironmentVariable("PHONE_STATE", PhoneState)
         Environment.SetEnvironmentVariable("CMD_OPEN_LOG", Opened)
         File.Delete(PhoneState)
@@ -172,4 +176,9 @@ End Class
 
 <CollectionDefinition("app", DisableParallelization:=True)>
 Public Class AppCollection
+    Implements ICollectionFixture(Of AppCollection), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        App.Finished = True
+    End Sub
 End Class
