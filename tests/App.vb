@@ -43,6 +43,7 @@ Public Class App
             File.WriteAllText(Path.Combine(Folder, name), "")
         Next
         Directory.SetCurrentDirectory(Folder)
+        ForgetSavedSettings()
         With 搞机工具箱.My.MySettings.Default
             .Reset()
             .DThemeNum = 4
@@ -67,6 +68,18 @@ Public Class App
         ui.IsBackground = True
         ui.Start()
         ready.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes this test process's own user.config, as a new user has none. Mono's Reset keeps
+    ''' what an earlier run saved there.
+    ''' </summary>
+    Public Shared Sub ForgetSavedSettings()
+        Dim root = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        If Not Directory.Exists(root) Then Return
+        For Each config In Directory.GetFiles(root, "user.config", SearchOption.AllDirectories)
+            If Path.GetFileName(Path.GetDirectoryName(config)).StartsWith(AppDomain.CurrentDomain.FriendlyName & "_") Then File.Delete(config)
+        Next
     End Sub
 
     Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)

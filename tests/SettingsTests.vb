@@ -34,11 +34,8 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub SettingNeverAssignedKeepsItsDefaultThroughSaveAndReload()
-        ' Starts from no saved settings, as a new user does: this test process's own user.config goes.
-        Dim root = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        For Each config In Directory.GetFiles(root, "user.config", SearchOption.AllDirectories)
-            If Path.GetFileName(Path.GetDirectoryName(config)).StartsWith(AppDomain.CurrentDomain.FriendlyName & "_") Then File.Delete(config)
-        Next
+        ' Starts from no saved settings, as a new user does.
+        App.ForgetSavedSettings()
         Dim saved As New 搞机工具箱.My.MySettings With {.autoFill = True}
         saved.Save()
         Assert.Equal("/sdcard/", New 搞机工具箱.My.MySettings().pushFilePath)
