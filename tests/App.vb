@@ -21,6 +21,7 @@ Public Class App
     ''' <summary>Title and text of every dialog shown, oldest first.</summary>
     Public Shared ReadOnly Seen As New List(Of String)
     Private Shared form As 搞机工具箱.Main
+    Private Shared ui As Thread
     ''' <summary>The page and the action bar's colour as the program started.</summary>
     Public Shared StartPage, StartBar As Integer
     ''' <summary>Set when the tests that share the program have all run.</summary>
@@ -53,21 +54,33 @@ Public Class App
             .autoFill = False
         End With
         Dim ready As New ManualResetEvent(False)
-        Dim ui As New Thread(Sub()
-                                 form = 搞机工具箱.My.MyProject.Forms.Main
-                                 AddHandler form.Shown, Sub()
-                                                            StartPage = form.MaterialTabControl1.SelectedIndex
-                                                            StartBar = HomeTests.ActionBar(form)
-                                                            ready.Set()
-                                                        End Sub
-                                 Dim timer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
-                                 AddHandler timer.Tick, AddressOf AnswerDialogs
-                                 Application.Run(form)
-                             End Sub)
+        ui = New Thread(Sub()
+                         form = 搞机工具箱.My.MyProject.Forms.Main
+                         AddHandler form.Shown, Sub()
+                                                    StartPage = form.MaterialTabControl1.SelectedIndex
+                                                    StartBar = HomeTests.ActionBar(form)
+                                                    ready.Set()
+                                                End Sub
+                         Dim timer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                         AddHandler timer.Tick, AddressOf AnswerDialogs
+                         Application.Run(form)
+                     End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
         ready.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Leaves the program idle on 关于, its pages' polling done, and closes its window, so that
+    ''' nothing of it is at work when the run ends: Mono's exit can hang on a thread busy in runCmd.
+    ''' </summary>
+    Public Shared Sub Close()
+        If form Is Nothing Then Return
+        Page(9)
+        Thread.Sleep(3000)
+        OnUi(Sub(m) m.Close())
+        ui.Join(10000)
     End Sub
 
     ''' <summary>
@@ -193,5 +206,6 @@ Public Class AppCollection
 
     Public Sub Dispose() Implements IDisposable.Dispose
         App.Finished = True
+        App.Close()
     End Sub
 End Class

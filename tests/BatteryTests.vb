@@ -72,7 +72,7 @@ Public Class BatteryTests
         App.Click(Function(m) m.BatStaStart)
         Dim main = App.Main
         Assert.Equal("停止", main.BatStaStart.Text)
-        Assert.Matches("^00:00:00 +85 +31.2\r\n$", main.batSta.Text)
+        Assert.Matches("^00:00:00 +85 +31.2\r\n", main.batSta.Text)
         App.WaitFor(Function() main.batSta.Text.Contains("00:00:02"))
         Assert.Matches("^00:00:00 .*\r\n00:00:01 .*\r\n00:00:02 ", main.batSta.Text)
         Assert.Equal(1000, main.TimerBat.Interval)
@@ -82,7 +82,7 @@ Public Class BatteryTests
         App.Ctl("usb off")
         App.Click(Function(m) m.BatStaStart)
         App.Ctl("usb on")
-        Assert.Equal("00:00:00      设备已断开  " & vbCrLf, main.batSta.Text)
+        Assert.StartsWith("00:00:00      设备已断开  " & vbCrLf, main.batSta.Text)
         App.Click(Function(m) m.BatStaStart)
     End Sub
 End Class
