@@ -67,7 +67,7 @@ Partial Public Class Main
         End If
         Return ErrExist
     End Function
-    Private Sub MaterialButton2_Click(sender As Object, e As EventArgs) Handles EnablePkg.Click
+    Private Sub EnablePkg_Click(sender As Object, e As EventArgs) Handles EnablePkg.Click
         If Not GetApkExist() Then
             Msgbox2(Me, "ERROR", pkg.Text + "不存在，请检查包名！", "确定", True, "取消")
         Else
@@ -276,10 +276,10 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' This is bound to MouseWheel, not Click. Scrolling over the extract button reinstalls
-    ''' pkg.Text with install-existing, with no existence check first.
+    ''' Scrolling over the extract button reinstalls pkg.Text with install-existing, with no
+    ''' existence check first.
     ''' </summary>
-    Private Sub ExtApk2_Click(sender As Object, e As EventArgs) Handles ExtApk.MouseWheel
+    Private Sub ExtApk_MouseWheel(sender As Object, e As EventArgs) Handles ExtApk.MouseWheel
 
         ' install-existing restores a package that is still on the device but was removed for the
         ' current user.
@@ -311,7 +311,7 @@ Partial Public Class Main
     ''' <summary>
     ''' The switch sets all eighteen checkboxes to its own state in both directions.
     ''' </summary>
-    Private Sub MaterialSwitch2_CheckedChanged(sender As Object, e As EventArgs) Handles ChooseAll.CheckedChanged
+    Private Sub ChooseAll_CheckedChanged(sender As Object, e As EventArgs) Handles ChooseAll.CheckedChanged
         If ChooseAll.Checked = True Then
             gsf.Checked = True
             yy.Checked = True
@@ -359,7 +359,7 @@ Partial Public Class Main
     ''' Each checked box enables one fixed package. The snackbar shows whether or not any command
     ''' succeeded.
     ''' </summary>
-    Private Sub MaterialButton10_Click(sender As Object, e As EventArgs) Handles EnableAll.Click
+    Private Sub EnableAll_Click(sender As Object, e As EventArgs) Handles EnableAll.Click
         If bk.Checked = True Then
             SC("adb -s " + ConnDevice.Text + " shell pm enable com.google.android.apps.podcasts")
         End If

@@ -103,13 +103,13 @@ Partial Public Class Main
     ''' <summary>
     ''' Runs on every activation, so the size is restored each time the form regains focus.
     ''' </summary>
-    Private Sub Main_Load2(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Main_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Me.Height = 580
         Me.Width = xpkjWidth
     End Sub
 
     'Tabcontrol控件菜单改变事件
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MaterialTabControl1.SelectedIndexChanged
+    Private Sub MaterialTabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MaterialTabControl1.SelectedIndexChanged
         'TabPage跳转判断
         Select Case MaterialTabControl1.SelectedIndex
             Case = 0

@@ -4,7 +4,7 @@ Imports System.Threading
 Partial Public Class Main
     Inherits MaterialSkin.Controls.MaterialForm
 
-    Private Sub MaterialButton4_Click_1(sender As Object, e As EventArgs) Handles AutoLockScreen.Click
+    Private Sub AutoLockScreen_Click(sender As Object, e As EventArgs) Handles AutoLockScreen.Click
         If runCmd.Msgbox2(Me, "二次确认", "修改自动锁屏时间为 " + LockScrDura.Text + "s " + "?", "确定", True, "取消") = "OK" Then
             runCmd.SC("adb -s " + ConnDevice.Text + " shell settings put system screen_off_timeout " & LockScrDura.Text * 1000)
             runCmd.SnackBar(Me, "已修改自动锁屏时间为 " + LockScrDura.Text + "s", 3000) '触发SnackBar事件
@@ -158,7 +158,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub MaterialSwitch1_CheckedChanged(sender As Object, e As EventArgs) Handles AllowDg.CheckedChanged
+    Private Sub AllowDg_CheckedChanged(sender As Object, e As EventArgs) Handles AllowDg.CheckedChanged
         If AllowDg.Checked Then
             My.Settings.allowDowngrade = True
         Else
@@ -167,7 +167,7 @@ Partial Public Class Main
         My.Settings.Save()
     End Sub
 
-    Private Sub MaterialButton6_Click(sender As Object, e As EventArgs) Handles SavaPath.Click
+    Private Sub SavaPath_Click(sender As Object, e As EventArgs) Handles SavaPath.Click
         My.Settings.pushFilePath = RePathOnPhone.Text
         My.Settings.Save()
     End Sub
@@ -182,7 +182,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub commandText_Click(Sender As Object, e As KeyEventArgs) Handles commandText.KeyDown
+    Private Sub commandText_KeyDown(Sender As Object, e As KeyEventArgs) Handles commandText.KeyDown
         If e.KeyCode = Keys.Enter Then
             If My.Settings.clearO = True Then
                 resultArea.Text = ""
@@ -232,7 +232,7 @@ Partial Public Class Main
         My.Settings.Save()
     End Sub
 
-    Private Sub MaterialButton6_Click_1(sender As Object, e As EventArgs) Handles MaterialButton6.Click
+    Private Sub MaterialButton6_Click(sender As Object, e As EventArgs) Handles MaterialButton6.Click
         runCmd.JumpWeb("https://space.bilibili.com/100000001")
     End Sub
 
@@ -287,7 +287,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub MaterialButton11_Click(sender As Object, e As EventArgs) Handles LogInfo.Click
+    Private Sub LogInfo_Click(sender As Object, e As EventArgs) Handles LogInfo.Click
         Shell("cmd /c log.txt")
     End Sub
 

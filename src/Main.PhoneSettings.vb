@@ -70,7 +70,7 @@ Partial Public Class Main
         runCmd.SnackBar(Me, "已禁用所选项", 3000)
     End Sub
 
-    Private Sub MaterialButton4_Click(sender As Object, e As EventArgs) Handles ChangeDens.Click
+    Private Sub ChangeDens_Click(sender As Object, e As EventArgs) Handles ChangeDens.Click
         ' A unit must be selected. With none, SelectedItem is Nothing and ToString throws.
         If DensType.SelectedItem.ToString() = "DPI" Then
             runCmd.SC("adb -s " + ConnDevice.Text + " shell wm density " + DensNum.Text)
@@ -309,7 +309,7 @@ Partial Public Class Main
         runCmd.SnackBar(Me, "已恢复", 3000)
     End Sub
 
-    Private Sub MaterialButton2_Click_1(sender As Object, e As EventArgs) Handles SwitchTheme.Click
+    Private Sub SwitchTheme_Click(sender As Object, e As EventArgs) Handles SwitchTheme.Click
         ' colorNum cycles through 1 to 5. After case 5 it is set back to 0, so the next click
         ' starts again at 1. The case number is what gets saved in DThemeNum.
         colorNum += 1
@@ -411,13 +411,13 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub SysFontSlider_Scroll(sender As Object, e As EventArgs) Handles SysFontSlider.MouseMove
+    Private Sub SysFontSlider_MouseMove(sender As Object, e As EventArgs) Handles SysFontSlider.MouseMove
         ' Moving the mouse only updates the preview label. The scale is applied on MouseUp. Each
         ' slider step is 0.04, so 25 gives 1x and 50 gives 2x.
         FontSetInfo.Text = "设定倍数：" & SysFontSlider.Value * 0.04 & "x"
     End Sub
 
-    Private Sub SysFontSlider_Click2(sender As Object, e As EventArgs) Handles SysFontSlider.MouseUp
+    Private Sub SysFontSlider_MouseUp(sender As Object, e As EventArgs) Handles SysFontSlider.MouseUp
         ' The same Value * 0.04 is used for the command, the label and the snackbar, so all three
         ' show one number.
         runCmd.SC("adb -s " + ConnDevice.Text + " shell settings put system font_scale " & SysFontSlider.Value * 0.04)
@@ -425,32 +425,32 @@ Partial Public Class Main
         runCmd.SnackBar(Me, "设定倍数：" & SysFontSlider.Value * 0.04 & "x", 2000)
     End Sub
 
-    Private Sub WinAnmiSlider_Click(sender As Object, e As EventArgs) Handles WinAnmiSlider.MouseMove
+    Private Sub WinAnmiSlider_MouseMove(sender As Object, e As EventArgs) Handles WinAnmiSlider.MouseMove
         AniSpeedW.Text = "窗口：" & WinAnmiSlider.Value * 0.04 & "x"
     End Sub
 
-    Private Sub DuraAnmiSlider_Click(sender As Object, e As EventArgs) Handles DuraAnmiSlider.MouseMove
+    Private Sub DuraAnmiSlider_MouseMove(sender As Object, e As EventArgs) Handles DuraAnmiSlider.MouseMove
         AniSpeedD.Text = "过渡：" & DuraAnmiSlider.Value * 0.04 & "x"
     End Sub
 
-    Private Sub ProgAnmiSlider_Click(sender As Object, e As EventArgs) Handles ProgAnmiSlider.MouseMove
+    Private Sub ProgAnmiSlider_MouseMove(sender As Object, e As EventArgs) Handles ProgAnmiSlider.MouseMove
         AniSpeedP.Text = "程序：" & ProgAnmiSlider.Value * 0.04 & "x"
     End Sub
 
-    Private Sub WinAnmiSlider_Click2(sender As Object, e As EventArgs) Handles WinAnmiSlider.MouseUp
+    Private Sub WinAnmiSlider_MouseUp(sender As Object, e As EventArgs) Handles WinAnmiSlider.MouseUp
         ' Global animation scale. A slider value of 0 sends 0, which turns this animation off.
         runCmd.SC("adb -s " + ConnDevice.Text + " shell settings put global window_animation_scale " & WinAnmiSlider.Value * 0.04)
         AniSpeedW.Text = "窗口：" & WinAnmiSlider.Value * 0.04 & "x"
         runCmd.SnackBar(Me, "窗口动画倍数：" & WinAnmiSlider.Value * 0.04 & "x", 2000)
     End Sub
 
-    Private Sub DuraAnmiSlider_Click2(sender As Object, e As EventArgs) Handles DuraAnmiSlider.MouseUp
+    Private Sub DuraAnmiSlider_MouseUp(sender As Object, e As EventArgs) Handles DuraAnmiSlider.MouseUp
         runCmd.SC("adb -s " + ConnDevice.Text + " shell settings put global transition_animation_scale " & DuraAnmiSlider.Value * 0.04)
         AniSpeedD.Text = "过渡：" & DuraAnmiSlider.Value * 0.04 & "x"
         runCmd.SnackBar(Me, "过渡动画倍数：" & DuraAnmiSlider.Value * 0.04 & "x", 2000)
     End Sub
 
-    Private Sub ProgAnmiSlider_Click2(sender As Object, e As EventArgs) Handles ProgAnmiSlider.MouseUp
+    Private Sub ProgAnmiSlider_MouseUp(sender As Object, e As EventArgs) Handles ProgAnmiSlider.MouseUp
         runCmd.SC("adb -s " + ConnDevice.Text + " shell settings put global animator_duration_scale " & ProgAnmiSlider.Value * 0.04)
         AniSpeedP.Text = "程序：" & ProgAnmiSlider.Value * 0.04 & "x"
         runCmd.SnackBar(Me, "程序动画倍数：" & ProgAnmiSlider.Value * 0.04 & "x", 2000)

@@ -85,7 +85,7 @@ Public Class AppsTests
         Assert.Equal("false", Package("com.android.chrome", "installed"))
         Assert.Matches("卸载\(系统软件\) +com.android.chrome$", LastLog())
         App.Answer("确定")
-        App.Raise("ExtApk2_Click", New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120))
+        App.Raise("ExtApk_MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120))
         Assert.Equal("true", Package("com.android.chrome", "installed"))
         Assert.True(App.Shown("已重新安装系统软件 com.android.chrome"))
     End Sub

@@ -11,7 +11,7 @@ Public Class SteplessTests
         App.WaitFor(Function() main.LockDuraNow.Text = "当前锁屏时间：30 s")
         Assert.Equal(12, main.WinAnmiSlider.Value)
         App.OnUi(Sub(m) m.SysFontSlider.Value = 30)
-        App.Raise("SysFontSlider_Click2", Release)
+        App.Raise("SysFontSlider_MouseUp", Release)
         Assert.Equal("1.2", App.Phone("shell settings get system font_scale"))
         Assert.Equal("当前倍数：1.2x", main.FontInfo.Text)
         App.OnUi(Sub(m)
@@ -19,7 +19,7 @@ Public Class SteplessTests
                      m.DuraAnmiSlider.Value = 50
                      m.ProgAnmiSlider.Value = 50
                  End Sub)
-        For Each handler In {"WinAnmiSlider_Click2", "DuraAnmiSlider_Click2", "ProgAnmiSlider_Click2"}
+        For Each handler In {"WinAnmiSlider_MouseUp", "DuraAnmiSlider_MouseUp", "ProgAnmiSlider_MouseUp"}
             App.Raise(handler, Release)
         Next
         For Each key In {"window_animation_scale", "transition_animation_scale", "animator_duration_scale"}

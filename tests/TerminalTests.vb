@@ -2,7 +2,7 @@
 Public Class TerminalTests
     Private Shared Sub Type(command As String)
         App.OnUi(Sub(m) m.commandText.Text = command)
-        App.Raise("commandText_Click", New KeyEventArgs(Keys.Enter))
+        App.Raise("commandText_KeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     Private Shared Sub Open()
