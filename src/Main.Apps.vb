@@ -59,13 +59,13 @@ Partial Public Class Main
         Return ResoX * 160 / CInt(dp)
     End Function
     Function GetApkExist()
-        Dim ErrExist As Boolean = True
+        Dim exists As Boolean = True
         ' "pm path" prints one "package:<path>" line per APK. After stripping the prefix and
         ' newlines, an empty result means the package is not installed.
         If Replace(Replace(SC("adb -s " + ConnDevice.Text + " shell pm path " + pkg.Text), "package:", ""), vbNewLine, "") = "" Then
-            ErrExist = False
+            exists = False
         End If
-        Return ErrExist
+        Return exists
     End Function
     Private Sub EnablePkg_Click(sender As Object, e As EventArgs) Handles EnablePkg.Click
         If Not GetApkExist() Then
@@ -81,8 +81,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub InsPkg_Click(sender As Object, e As EventArgs) Handles InsPkg.Click
-        Dim logpath As String = Application.StartupPath + "\Log\install.txt"
-        Dim SDK = Int(CObj(SC("adb -s " + ConnDevice.Text + " shell getprop ro.build.version.sdk")))
+        Dim SDK = Int(SC("adb -s " + ConnDevice.Text + " shell getprop ro.build.version.sdk"))
         Dim allow As String
 
         ' From API 34, installs of apps with a low target SDK are blocked, and this flag lifts
@@ -101,22 +100,21 @@ Partial Public Class Main
         InsPkg.Text = "安装中..."
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            For Each strFile As String In OpenFileDialog1.FileNames
-                Dim fileadd = strFile
-                Dim rst As String = SC("adb -s " + ConnDevice.Text + " install " & allow & """" & fileadd & """")
+            For Each filePath As String In OpenFileDialog1.FileNames
+                Dim result As String = SC("adb -s " + ConnDevice.Text + " install " & allow & """" & filePath & """")
                 ' With allowDowngrade set, the plain install has already run. A second install
-                ' with -r (replace) and -d (allow version downgrade) then follows, and rst holds
-                ' only its result.
+                ' with -r (replace) and -d (allow version downgrade) then follows, and result
+                ' holds only its result.
                 If My.Settings.allowDowngrade = True Then
-                    rst = SC("adb -s " + ConnDevice.Text + " install " & allow & " -r -d """ & fileadd & """")
+                    result = SC("adb -s " + ConnDevice.Text + " install " & allow & " -r -d """ & filePath & """")
                 End If
 
                 ' Success is judged only by "Success" appearing anywhere in the adb output.
-                If rst.Contains("Success") = True Then
+                If result.Contains("Success") = True Then
                     SnackBar(Me, "安装完成！", 3000)
                     InsPkg.Text = "安装软件"
                 Else
-                    Msgbox2(Me, "ERROR", fileadd + " 安装失败！请检查软件签名与版本号", "确定", False, "取消")
+                    Msgbox2(Me, "ERROR", filePath + " 安装失败！请检查软件签名与版本号", "确定", False, "取消")
                     InsPkg.Text = "安装软件"
                 End If
             Next
@@ -132,19 +130,18 @@ Partial Public Class Main
 
         SedFile.Text = "发送中..."
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            For Each strFile As String In OpenFileDialog1.FileNames
-                Dim fileadd = strFile
+            For Each filePath As String In OpenFileDialog1.FileNames
 
                 ' The last path segment is the file name. For example, "C:\a\b.txt" gives "b.txt".
-                Dim adds = Strings.Split(fileadd, IO.Path.DirectorySeparatorChar)
+                Dim pathParts = Strings.Split(filePath, IO.Path.DirectorySeparatorChar)
                 ' The name is appended directly to pushFilePath, so that setting must end with
                 ' "/".
-                Dim addinstall = SC("adb -s " + ConnDevice.Text + " push " + """" + fileadd + """ " + """" + My.Settings.pushFilePath + adds(UBound(adds)) + """")
-                If addinstall.Contains("pushed") Then
+                Dim pushResult = SC("adb -s " + ConnDevice.Text + " push " + """" + filePath + """ " + """" + My.Settings.pushFilePath + pathParts(UBound(pathParts)) + """")
+                If pushResult.Contains("pushed") Then
                     SnackBar(Me, "发送完成！", 3000)
                     SedFile.Text = "发送文件"
                 Else
-                    Msgbox2(Me, "ERROR", fileadd + " 发送失败！", "确定", False, "取消")
+                    Msgbox2(Me, "ERROR", filePath + " 发送失败！", "确定", False, "取消")
                     SedFile.Text = "发送文件"
                 End If
             Next
@@ -299,10 +296,10 @@ Partial Public Class Main
             ' changes, the fields shift or the indexing throws, and nothing here catches it.
             Dim d = Strings.Split(SC("adb -s " + ConnDevice.Text + " shell dumpsys package " + pkg.Text + " | findstr ""version"""), "signatures=")
             ' Mid(..., 4) drops the first three characters before splitting into fields.
-            Dim cl = Strings.Split(Mid(d(0), 4), " ")
-            Dim p = Strings.Split(Mid(d(0), 4), vbNewLine)
+            Dim fields = Strings.Split(Mid(d(0), 4), " ")
+            Dim lines = Strings.Split(Mid(d(0), 4), vbNewLine)
             Dim cpu As String = Replace(Replace(SC("adb -s " + ConnDevice.Text + " shell dumpsys package " + pkg.Text + " | findstr ""primaryCpuAbi"""), " ", ""), vbNewLine, "")
-            Dim msg As String = Replace(p(1), " ", "") + vbNewLine + cl(1) + vbNewLine + cl(2) + vbNewLine + cl(3) + cpu
+            Dim msg As String = Replace(lines(1), " ", "") + vbNewLine + fields(1) + vbNewLine + fields(2) + vbNewLine + fields(3) + cpu
 
             LongMsgBox.LoadData.Text = msg
         End If

@@ -27,12 +27,12 @@ Partial Public Class Main
 
             ' Strips the header line, the word "device" and line breaks, leaving serials separated
             ' by tabs. For example, two devices give "ABC\tXYZ\t".
-            Dim Devices1 As String = Replace(Replace(Replace(SC("adb devices"), "List of devices attached", ""), "device", ""), vbCrLf, "")
-            ' SN is the number of tabs, so two devices give 2. With the last tab trimmed, the next
-            ' Split returns that many serials.
-            Dim SN = UBound(Split(Devices1, vbTab))
+            Dim devices As String = Replace(Replace(Replace(SC("adb devices"), "List of devices attached", ""), "device", ""), vbCrLf, "")
+            ' tabCount is the number of tabs, so two devices give 2. With the last tab trimmed, the
+            ' next Split returns that many serials.
+            Dim tabCount = UBound(Split(devices, vbTab))
 
-            Dim DeviceList() As String = Split(Devices1.TrimEnd(ControlChars.Tab), vbTab, SN)
+            Dim DeviceList() As String = Split(devices.TrimEnd(ControlChars.Tab), vbTab, tabCount)
             Me.ConnDevice.DataSource = DeviceList
         Else
         End If

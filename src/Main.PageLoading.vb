@@ -36,9 +36,9 @@ Partial Public Class Main
         TabPage8.BackColor = Color.WhiteSmoke
         TabPage9.BackColor = Color.WhiteSmoke
         TabPage10.BackColor = Color.WhiteSmoke
-        xpkjWidth = 960
+        formWidth = 960
         Me.Height = 580
-        Me.Width = 960
+        Me.Width = formWidth
         ' Both branches end the program, so the form is only used with a device in adb or fastboot
         ' mode.
         If runCmd.CurrentMode() = "nodevices" Then
@@ -57,16 +57,15 @@ Partial Public Class Main
             Else
                 LANDebug.Text = "网络调试"
             End If
-            Dim t As String
+            Dim devices As String
             ' Strips the header, the word "device" and line breaks, leaving serials each followed
             ' by a tab; "List of devices attached\r\nABC\tdevice\r\n" becomes "ABC\t".
-            t = Replace(Replace(Replace(runCmd.SC("adb devices"), "List of devices attached", ""), "device", ""), vbCrLf, "")
-            Dim dv = Split(t, vbTab)
+            devices = Replace(Replace(Replace(runCmd.SC("adb devices"), "List of devices attached", ""), "device", ""), vbCrLf, "")
             ' UBound equals the tab count.
-            Dim shou = UBound(dv)
+            Dim tabCount = UBound(Split(devices, vbTab))
             ' The last tab is trimmed first, so the split gives exactly that many serials.
-            Dim dv1 = Split(t.TrimEnd(ControlChars.Tab), vbTab, shou)
-            ConnDevice.DataSource = dv1
+            Dim deviceList = Split(devices.TrimEnd(ControlChars.Tab), vbTab, tabCount)
+            ConnDevice.DataSource = deviceList
         End If
         ' Values outside 1 to 5 keep the designer's default color scheme.
         Select Case My.Settings.DThemeNum
@@ -105,7 +104,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub Main_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Me.Height = 580
-        Me.Width = xpkjWidth
+        Me.Width = formWidth
     End Sub
 
     'Tabcontrol控件菜单改变事件
@@ -167,7 +166,7 @@ Partial Public Class Main
                 t2 = New Thread(New ThreadStart(AddressOf GetAniSpeed))
                 t2.Start()
             Case = 6
-                n = 0
+                batStaClicks = 0
                 If My.Settings.assHelp = False Then
                     runCmd.Msgbox2(Me, "提示", "初次使用请观看视频教程", "确定", False, "取消")
                     runCmd.JumpWeb("https://guide.example/script-helper-video")
@@ -186,7 +185,6 @@ Partial Public Class Main
                 TouchSimu.Enabled = False
                 SAR.Enabled = False
                 BatScript.Text = "未选择脚本"
-            ' Select Case matches by value, so the order of cases 8 and 7 does not matter.
             Case = 8
                 AllowDg.Checked = My.Settings.allowDowngrade
                 RePathOnPhone.Text = My.Settings.pushFilePath
@@ -215,13 +213,13 @@ Partial Public Class Main
     End Sub
 
     Sub GetFontInfo()
-        Dim n As Double
+        Dim fontScale As Double
         Try
-            n = CDbl(runCmd.SC("adb -s " + ConnDevice.Text + " shell settings get system font_scale"))
+            fontScale = CDbl(runCmd.SC("adb -s " + ConnDevice.Text + " shell settings get system font_scale"))
             ' The slider counts in steps of 0.04, so a scale of 1.0 gives 25 and 1.12 gives 28.
-            SysFontSlider.Value = n / 0.04
-            FontInfo.Text = "当前倍数：" + CStr(n) + "x"
-            FontSetInfo.Text = "设定倍数：" + CStr(n) + "x"
+            SysFontSlider.Value = fontScale / 0.04
+            FontInfo.Text = "当前倍数：" + CStr(fontScale) + "x"
+            FontSetInfo.Text = "设定倍数：" + CStr(fontScale) + "x"
             ' The timeout is in milliseconds; 30000 shows as 30 s. A failure here also shows the
             ' font error.
             LockDuraNow.Text = "当前锁屏时间：" + CStr((CDbl(Replace(runCmd.SC("adb -s " + ConnDevice.Text + " shell settings get system screen_off_timeout"), vbCrLf, "")) / 1000)) + " s"
@@ -286,19 +284,19 @@ Partial Public Class Main
         Try
             ' The text after the colon is the percentage; "  level: 85" gives 85.
             Dim level As Double = CInt(Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr level"), ":")(1))
-            Dim UstbV = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr voltage")
-            Dim UstbVspl = Split(UstbV, "voltage: ")
+            Dim voltageLines = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr voltage")
+            Dim voltageParts = Split(voltageLines, "voltage: ")
             Dim voltage As String
             ' When a "Max charging voltage:" line comes first, the battery voltage is the third
             ' piece. "Max charging voltage: 5000000\r\n  voltage: 4350" splits into three, and
             ' 4350 mV becomes 4.35 V.
-            If UstbV.Contains("Max charging voltage:") Then
-                voltage = CDbl(Replace(UstbVspl(2), "voltage:", "") / 1000)
+            If voltageLines.Contains("Max charging voltage:") Then
+                voltage = Replace(voltageParts(2), "voltage:", "") / 1000
             Else
-                voltage = CDbl(Replace(UstbVspl(1), "voltage:", "") / 1000)
+                voltage = Replace(voltageParts(1), "voltage:", "") / 1000
             End If
             ' Temperature is reported in tenths of a degree; 312 gives 31.2.
-            Dim temp As Double = CDbl(Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr temp"), "temperature:")(1) / 10)
+            Dim temp As Double = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr temp"), "temperature:")(1) / 10
             BatSpec.Text = "电量：" + CStr(level) + "%  电压：" + CStr(voltage) + "V" + "  温度：" + CStr(temp) + "℃"
         Catch ex As Exception
             ' When battery details cannot be read, the summary shows N/A after this message.
@@ -321,10 +319,10 @@ Partial Public Class Main
         androidLabel.Text = "系统：" & "Android " & Replace(runCmd.SC("adb -s " + ConnDevice.Text + " shell getprop ro.build.version.release"), vbCrLf, " ") + "(API" + Replace(runCmd.SC("adb -s " + ConnDevice.Text + " shell getprop ro.build.version.sdk"), vbCrLf, "") + ")"
         buildLabel.Text = "编译版本：" & Replace(runCmd.SC("adb -s " + ConnDevice.Text + " shell getprop ro.odm.build.version.incremental"), vbCrLf, " ")
         Try '以免不兼容
-            ' Kernels without a Hardware line give a single element, so cpu(1) throws and N/A is
+            ' Kernels without a Hardware line give a single element, so parts(1) throws and N/A is
             ' shown.
-            cpu = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell cat /proc/cpuinfo | findstr Hardware"), ":")
-            socLabel.Text = "平台：" & cpu(1)
+            parts = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell cat /proc/cpuinfo | findstr Hardware"), ":")
+            socLabel.Text = "平台：" & parts(1)
         Catch ex As Exception
             socLabel.Text = "平台：N/A"
         End Try
@@ -337,20 +335,20 @@ Partial Public Class Main
         archLabel.Text = "CPU架构：" + Replace(runCmd.SC("adb -s " + ConnDevice.Text + " shell getprop ro.product.cpu.abi"), vbCrLf, "")
         Try
             ' Same battery parsing as GetBatSpecInfo, but a failure only shows N/A here.
-            cpu = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr level"), ":")
-            Dim level As Integer = CInt(cpu(1))
+            parts = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr level"), ":")
+            Dim level As Integer = CInt(parts(1))
 
-            Dim UstbV = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr voltage")
-            Dim UstbVspl = Split(UstbV, "voltage: ")
+            Dim voltageLines = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr voltage")
+            Dim voltageParts = Split(voltageLines, "voltage: ")
             Dim voltage As String
-            If UstbV.Contains("Max charging voltage:") Then
-                voltage = CDbl(Replace(UstbVspl(2), "voltage:", "") / 1000)
+            If voltageLines.Contains("Max charging voltage:") Then
+                voltage = Replace(voltageParts(2), "voltage:", "") / 1000
             Else
-                voltage = CDbl(Replace(UstbVspl(1), "voltage:", "") / 1000)
+                voltage = Replace(voltageParts(1), "voltage:", "") / 1000
             End If
 
-            cpu = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr temp"), "temperature:")
-            Dim temp As Double = CDbl(cpu(1) / 10)
+            parts = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr temp"), "temperature:")
+            Dim temp As Double = parts(1) / 10
             batLabel.Text = "电池信息：" + CStr(level) + "%  " + CStr(voltage) + "V" + "  " + CStr(temp) + "℃"
         Catch ex As Exception
             batLabel.Text = "电池信息：N/A"

@@ -117,18 +117,18 @@ Partial Public Class Main
 
     Private Sub TimerBat_Tick(sender As Object, e As EventArgs) Handles TimerBat.Tick
         time += TimerBat.Interval / 1000
-        Dim t As New TimeSpan(10000000L * time)
-        Dim outstr As String = t.Hours.ToString("00") + ":" + t.Minutes.ToString("00") + ":" + t.Seconds.ToString("00")
+        Dim span As New TimeSpan(TimeSpan.TicksPerSecond * time)
+        Dim elapsed As String = span.Hours.ToString("00") + ":" + span.Minutes.ToString("00") + ":" + span.Seconds.ToString("00")
         Try
-            Dim finBat As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
-            Arr = Split(finBat, "temperature:")
-            Dim cap As String = Replace(Arr(0), "level:", "")
-            Dim temp As String = Math.Round(Arr(1) / 10, 2)
-            batSta.SelectedText = outstr & "        " & CInt(cap) & "            " & temp & vbCrLf
+            Dim battery As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
+            batteryParts = Split(battery, "temperature:")
+            Dim level As String = Replace(batteryParts(0), "level:", "")
+            Dim temp As String = Math.Round(batteryParts(1) / 10, 2)
+            batSta.SelectedText = elapsed & "        " & CInt(level) & "            " & temp & vbCrLf
             batSta.Focus()
             batSta.ScrollToCaret()
         Catch
-            batSta.SelectedText = outstr & "      设备已断开" & "  " & vbCrLf
+            batSta.SelectedText = elapsed & "      设备已断开" & "  " & vbCrLf
         End Try
     End Sub
 
@@ -358,8 +358,8 @@ Partial Public Class Main
         Label15.Visible = False
         Label36.Left = 40
         MaterialCard9.Left = 40
-        xpkjWidth = 450
-        Me.Width = xpkjWidth
+        formWidth = 450
+        Me.Width = formWidth
         Me.WindowState = FormWindowState.Minimized
         Me.WindowState = FormWindowState.Normal
     End Sub
@@ -383,10 +383,10 @@ Partial Public Class Main
     End Sub
 
     Sub RunLABADB()
-        Dim Str1 As String = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell ip addr show to 0.0.0.0/0 scope global | findstr inet"), "/")(0)
-        Dim ADBSRV As String = Replace(Replace(Str1, "inet ", ""), " ", "")
+        Dim inetLine As String = Split(runCmd.SC("adb -s " + ConnDevice.Text + " shell ip addr show to 0.0.0.0/0 scope global | findstr inet"), "/")(0)
+        Dim phoneIp As String = Replace(Replace(inetLine, "inet ", ""), " ", "")
         If runCmd.SC("adb -s " + ConnDevice.Text + " tcpip 5555").Contains("restarting") Then
-            If runCmd.SC("adb connect " + ADBSRV).Contains("connected") Then
+            If runCmd.SC("adb connect " + phoneIp).Contains("connected") Then
                 runCmd.Msgbox2(Me, "连接成功！", "请在列表内选择网络设备，连接后即可断开数据线！", "确定", False, "确定")
                 RefreshDevices.PerformClick()
             Else
@@ -404,9 +404,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub BatStaStart_Click(sender As Object, e As EventArgs) Handles BatStaStart.Click
-        n = n + 1
-        Dim ChooseType As String = SampleBat.SelectedItem.ToString
-        Select Case ChooseType
+        batStaClicks = batStaClicks + 1
+        Select Case SampleBat.SelectedItem.ToString
             Case "1s"
                 TimerBat.Interval = 1000
             Case "3s"
@@ -421,17 +420,17 @@ Partial Public Class Main
                 TimerBat.Interval = 60000
         End Select
         time = 0
-        If n / 2 Mod 1 <> 0 Then
+        If batStaClicks / 2 Mod 1 <> 0 Then
             batSta.Text = ""
             TimerBat.Enabled = True
             BatStaStart.Icon = My.Resources.stop_circle_outline
             BatStaStart.Text = "停止"
             Try
-                Dim finBat As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
-                Arr = Split(finBat, "temperature:")
-                Dim cap As String = Replace(Arr(0), "level:", "")
-                Dim temp As Double = Math.Round(Arr(1) / 10, 2)
-                batSta.SelectedText = "00:00:00        " & CInt(cap) & "            " & temp & vbCrLf
+                Dim battery As String = runCmd.SC("adb -s " + ConnDevice.Text + " shell dumpsys battery | findstr ""temperature: level:""")
+                batteryParts = Split(battery, "temperature:")
+                Dim level As String = Replace(batteryParts(0), "level:", "")
+                Dim temp As Double = Math.Round(batteryParts(1) / 10, 2)
+                batSta.SelectedText = "00:00:00        " & CInt(level) & "            " & temp & vbCrLf
             Catch
                 batSta.SelectedText = "00:00:00      设备已断开" & "  " & vbCrLf
             End Try

@@ -77,7 +77,7 @@ Partial Public Class Main
         Else
             ' In percentage mode the entered value is converted to a DPI figure using the current
             ' resolution before it is sent.
-            runCmd.SC("adb -s " + ConnDevice.Text + " shell wm density " & GetDensDPI(DensNum.Text.ToString(), GetReso()))
+            runCmd.SC("adb -s " + ConnDevice.Text + " shell wm density " & GetDensDPI(DensNum.Text, GetReso()))
         End If
         runCmd.SnackBar(Me, "修改完成！", 3000)
         ' The density read-back runs on its own thread so the click handler returns without
@@ -200,8 +200,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub IconMargin_SelectedIndexChanged(sender As Object, e As EventArgs) Handles IconMargin.SelectedIndexChanged
-        Dim selected As String = IconMargin.SelectedItem.ToString()
-        Select Case selected
+        Select Case IconMargin.SelectedItem.ToString()
             ' The blank entry does nothing. "默认" deletes the setting so the system default applies
             ' again. The dp values are sent as bare numbers.
             Case " "
@@ -240,8 +239,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub StaIconNum2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles StaIconNum2.SelectedIndexChanged
-        Dim selected As String = StaIconNum2.SelectedItem.ToString()
-        Select Case selected
+        Select Case StaIconNum2.SelectedItem.ToString()
             ' The blank entry does nothing, and "默认" deletes the count so the system default
             ' returns.
             Case " "
