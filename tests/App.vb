@@ -187,7 +187,7 @@ Public Class App
         Loop
     End Sub
 
-    ''' <summary>A phone command through the program's own runCmd, for what a job left behind.</summary>
+    ''' <summary>A phone command through the program's own runCmd, for what an action left behind.</summary>
     Public Shared Function Phone(command As String) As String
         If form Is Nothing Then Start()
         Return 搞机工具箱.runCmd.SC("adb " & command).Trim()
